@@ -243,6 +243,7 @@ Public Class Form1
           MsgBox("This isn't where the error is. You still have 1 more chance.", , "Hint")
           nt += 1
         Else
+          Timer1.Enabled = False
           attempts += 1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
@@ -271,6 +272,7 @@ Public Class Form1
           MsgBox("This isn't where the error is. You still have 1 more chance.", , "Hint")
           nt += 1
         Else
+          Timer1.Enabled = False
           attempts += 1
           MsgBox("That was your last chance. Only 2 attempts allowed..", , "Hint")
           TextBox8.Visible = True
@@ -300,6 +302,7 @@ Public Class Form1
           MsgBox("This isn't where the error is. You still have 1 more chance.", , "Hint")
           nt += 1
         Else
+          Timer1.Enabled = False
           attempts += 1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
@@ -329,6 +332,7 @@ Public Class Form1
           MsgBox("This isn't where the error is. You still have 1 more chance.", , "Hint")
           nt += 1
         Else
+          Timer1.Enabled = False
           attempts += 1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
@@ -358,6 +362,7 @@ Public Class Form1
           MsgBox("This isn't where the error is. You still have 1 more chance.", , "Hint")
           nt += 1
         Else
+          Timer1.Enabled = False
           attempts += 1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
@@ -387,6 +392,7 @@ Public Class Form1
           MsgBox("This isn't where the error is. You still have 1 more chance.", , "Hint")
           nt += 1
         Else
+          Timer1.Enabled = False
           attempts += 1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
@@ -416,6 +422,7 @@ Public Class Form1
           MsgBox("This isn't where the error is. You still have 1 more chance.", , "Hint")
           nt += 1
         Else
+          Timer1.Enabled = False
           attempts += 1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
