@@ -47,8 +47,6 @@ Public Class Form1
     If attempts < 5 Then
       Button1.Visible = True
       Button1.Text = "Next Program"
-    Else
-      display_fnl_score()
     End If
     Button2.Text = "Quit Now"
 
@@ -154,6 +152,8 @@ Public Class Form1
           TextBox8.Text = "INCORRECT. " & attempts & " out of " & attemptsMax & " attempts over. "
         End If
     End Select
+    ' The final score comes after the check, so it counts this answer.
+    If attempts >= 5 Then display_fnl_score()
 
   End Sub
 
