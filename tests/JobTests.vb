@@ -34,45 +34,58 @@ Public Class JobTests
 
   <Fact>
   Sub ChooseBox_TheRightOneIsEditableUntilLeft()
-    Using form = Entered()
-      Dim box = Planted(form)
-      Assert.Empty(Answering(Sub() Click(box)))
-      Assert.False(box.ReadOnly)
-      Leave(box)
-      Assert.True(box.ReadOnly)
-      Assert.Equal("", Status(form))
-    End Using
+    ForEachPlantedBox(
+      Sub(form, box)
+        Assert.Empty(Click(box))
+        Assert.False(box.ReadOnly, box.Name)
+        Leave(box)
+        Assert.True(box.ReadOnly, box.Name)
+        Assert.Equal("", Status(form))
+      End Sub)
   End Sub
 
+  ''' <summary>Each code box, clicked twice where it holds no mistake, hints once, then ends the attempt.</summary>
   <Fact>
   Sub WrongBox_HintsOnceThenEndsTheAttemptAndTheCountdown()
-    Using form = Entered()
-      Dim seen = Answering(Sub() Click(WrongBox(form)))
-      Assert.Equal({"Hint: This isn't where the error is. You still have 1 more chance."}, seen)
-      Assert.True(Planted(form).Visible)
-      Assert.Equal("", Status(form))
+    Dim forms As New List(Of Form1)
+    Try
+      For Each name In Fixed.Keys
+        Dim form = Entered()
+        Do While Planted(form).Name = name
+          form.Dispose()
+          form = Entered()
+        Loop
+        forms.Add(form)
+        Dim box = form.Controls(name)
+        Assert.Equal({"Hint: This isn't where the error is. You still have 1 more chance."}, Click(box))
+        Assert.True(box.Visible)
+        Assert.Equal("", Status(form))
 
-      seen = Answering(Sub() Click(WrongBox(form)))
-      Assert.StartsWith("Hint: That was your last chance.", seen.Single())
-      Assert.Equal("1 out of 5 attempts over.", Status(form).Trim())
-      Assert.False(Planted(form).Visible)
-      Assert.Equal("Next Program", Button(form, 1).Text)
-      Assert.True(Button(form, 1).Visible)
-      Assert.Equal("Quit Now", Button(form, 2).Text)
+        Assert.StartsWith("Hint: That was your last chance.", Click(box).Single())
+        Assert.Equal("1 out of 5 attempts over.", Status(form).Trim())
+        Assert.False(box.Visible)
+        Assert.True(Button(form, 1).Visible)
+        Assert.Equal("Next Program", Button(form, 1).Text)
+        Assert.Equal("Quit Now", Button(form, 2).Text)
+        form.Controls("Label17").Text = "0:00"
+      Next
 
-      ' The countdown stops with the attempt: no timeout may count it a second time.
-      form.Controls("Label17").Text = "0:00"
+      ' The countdowns stop with the attempts: no timeout may count one a second time.
       Dim until = DateTime.Now.AddSeconds(1.5)
       Do While DateTime.Now < until
         Application.DoEvents()
       Loop
-      Assert.Equal("1 out of 5 attempts over.", Status(form).Trim())
-    End Using
+      For Each form In forms
+        Assert.Equal("1 out of 5 attempts over.", Status(form).Trim())
+      Next
+    Finally
+      forms.ForEach(Sub(form) form.Dispose())
+    End Try
 
     ' A click on the right box first uses up the free warning.
     Using form = Entered()
       Click(Planted(form))
-      Answering(Sub() Click(WrongBox(form)))
+      Click(WrongBox(form))
       Assert.Equal("1 out of 5 attempts over.", Status(form).Trim())
     End Using
   End Sub
@@ -124,14 +137,14 @@ Public Class JobTests
   <Fact>
   Sub NextProgram_StartsAfreshButCarriesTheAttempts()
     Using form = Entered()
-      Answering(Sub() Click(WrongBox(form)))
+      Click(WrongBox(form))
       Tick(form, "5:00")
       Button(form, 2).PerformClick()
       Button(form, 1).PerformClick()
       Assert.Equal("5:00", form.Controls("Label17").Text)
       Assert.Equal("Confirm", Button(form, 2).Text)
       Assert.Equal("", Status(form))
-      Assert.Single(Answering(Sub() Click(WrongBox(form))))
+      Assert.Single(Click(WrongBox(form)))
       Assert.Equal("", Status(form))
       Button(form, 2).PerformClick()
       Assert.Equal("INCORRECT. 2 out of 5 attempts over. ", Status(form))
@@ -176,8 +189,8 @@ Public Class JobTests
           box.Text = Fixed(box.Name)
           Button(form, 2).PerformClick()
         Case "wrong box"
-          Answering(Sub() Click(WrongBox(form)))
-          Answering(Sub() Click(WrongBox(form)))
+          Click(WrongBox(form))
+          Click(WrongBox(form))
         Case "timeout"
           Tick(form, "0:00")
       End Select

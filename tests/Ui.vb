@@ -24,6 +24,18 @@ Module Ui
     Return form
   End Function
 
+  ''' <summary>Opens programs until each code box has held the mistake once, and checks each such one.</summary>
+  Sub ForEachPlantedBox(check As Action(Of Form1, TextBox))
+    Dim seen As New HashSet(Of String)
+    For run = 1 To 500
+      If seen.Count = Fixed.Count Then Return
+      Using form = Entered()
+        If seen.Add(Planted(form).Name) Then check(form, Planted(form))
+      End Using
+    Next
+    Assert.Equal(Fixed.Count, seen.Count)
+  End Sub
+
   Function Button(form As Form, n As Integer) As Button
     Return CType(form.Controls("Button" & n), Button)
   End Function
@@ -44,9 +56,6 @@ Module Ui
     Return If(form.Controls("TextBox8").Visible, form.Controls("TextBox8").Text, "")
   End Function
 
-  Sub Click(box As Control)
-    Raise(box, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-  End Sub
 
   Sub Leave(box As Control)
     Raise(box, "OnLeave", EventArgs.Empty)
@@ -67,21 +76,21 @@ Module Ui
   End Sub
 
   ''' <summary>
-  ''' Runs action and presses OK on each message box that it opens, as a user would. Returns each
-  ''' box as "caption: text" (msgbox_text is where Mono's message box keeps its text).
+  ''' Clicks the box and presses OK on each message box that the click opens, as a user would.
+  ''' Returns each one as "caption: text" (msgbox_text is where Mono's message box keeps its text).
   ''' </summary>
-  Function Answering(action As Action) As List(Of String)
+  Function Click(box As Control) As List(Of String)
     Dim seen As New List(Of String)
     Using presser As New Timer With {.Interval = 50}
       AddHandler presser.Tick,
         Sub()
-          For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is Form1).ToList()
-            seen.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-            box.Controls.OfType(Of Button).First().PerformClick()
+          For Each shown In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is Form1).ToList()
+            seen.Add(shown.Text & ": " & CStr(shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(shown)))
+            shown.Controls.OfType(Of Button).First().PerformClick()
           Next
         End Sub
       presser.Start()
-      action()
+      Raise(box, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
     End Using
     Return seen
   End Function
