@@ -56,7 +56,6 @@ Module Ui
     Return If(form.Controls("TextBox8").Visible, form.Controls("TextBox8").Text, "")
   End Function
 
-
   Sub Leave(box As Control)
     Raise(box, "OnLeave", EventArgs.Empty)
   End Sub
