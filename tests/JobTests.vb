@@ -214,7 +214,7 @@ Public Class JobTests
       ClickAt(window, 72, 404)
       ClickAt(window, 184, 404)
       ClickAt(window, 184, 404)
-      Dim warning = Xdotool("search --sync --name ""^Warning!$""").Split(CChar(vbLf)).First()
+      Dim warning = WindowNamed("^Warning!$")
       Assert.False(program.HasExited)
       Xdotool("key --window " & warning & " Return")
       Assert.True(program.WaitForExit(10000))

@@ -99,8 +99,13 @@ Module Ui
     Application.DoEvents() ' takes this process's closed forms off the display first
     Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "program3.exe")
     Dim program = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
-    window = Xdotool("search --sync --name ""^Program 3 \(Jane Smith\)$""").Split(CChar(vbLf)).First()
+    window = WindowNamed("^Program 3 \(Jane Smith\)$")
     Return program
+  End Function
+
+  ''' <summary>Waits for a window whose name fits the pattern and returns its id.</summary>
+  Function WindowNamed(pattern As String) As String
+    Return Xdotool("search --sync --name """ & pattern & """").Split(CChar(vbLf)).First()
   End Function
 
   ''' <summary>
