@@ -44,7 +44,7 @@ Public Class Form1
     TextBox6.ReadOnly = True
     TextBox7.ReadOnly = True
     TextBox8.Visible = True
-    If attempts < 5 Then
+    If attempts < attemptsMax Then
       Button1.Visible = True
       Button1.Text = "Next Program"
     End If
@@ -153,7 +153,7 @@ Public Class Form1
         End If
     End Select
     ' The final score comes after the check, so it counts this answer.
-    If attempts >= 5 Then display_fnl_score()
+    If attempts >= attemptsMax Then display_fnl_score()
 
   End Sub
 
@@ -248,7 +248,7 @@ Public Class Form1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
           TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over. "
-          If attempts < 5 Then
+          If attempts < attemptsMax Then
             Button1.Visible = True
             Button1.Text = "Next Program"
           Else
@@ -277,7 +277,7 @@ Public Class Form1
           MsgBox("That was your last chance. Only 2 attempts allowed..", , "Hint")
           TextBox8.Visible = True
           TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
-          If attempts < 5 Then
+          If attempts < attemptsMax Then
             Button1.Visible = True
             Button1.Text = "Next Program"
           Else
@@ -307,7 +307,7 @@ Public Class Form1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
           TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
-          If attempts < 5 Then
+          If attempts < attemptsMax Then
             Button1.Visible = True
             Button1.Text = "Next Program"
           Else
@@ -337,7 +337,7 @@ Public Class Form1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
           TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
-          If attempts < 5 Then
+          If attempts < attemptsMax Then
             Button1.Visible = True
             Button1.Text = "Next Program"
           Else
@@ -367,7 +367,7 @@ Public Class Form1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
           TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
-          If attempts < 5 Then
+          If attempts < attemptsMax Then
             Button1.Visible = True
             Button1.Text = "Next Program"
           Else
@@ -397,7 +397,7 @@ Public Class Form1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
           TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
-          If attempts < 5 Then
+          If attempts < attemptsMax Then
             Button1.Visible = True
             Button1.Text = "Next Program"
           Else
@@ -427,7 +427,7 @@ Public Class Form1
           MsgBox("That was your last chance. Only 2 attempts allowed.", , "Hint")
           TextBox8.Visible = True
           TextBox8.Text = attempts & " out of " & attemptsMax & " attempts over."
-          If attempts < 5 Then
+          If attempts < attemptsMax Then
             Button1.Visible = True
             Button1.Text = "Next Program"
           Else
@@ -597,7 +597,7 @@ Public Class Form1
     If min < 0 Then       'time is up
       Timer1.Enabled = False
       attempts += 1
-      If attempts < 5 Then
+      If attempts < attemptsMax Then
         Button1.Visible = True
         Button1.Text = "Next Program"
         TextBox8.Visible = True
