@@ -15,7 +15,6 @@ Public Class Form1
   'Click this button to confirm the answer or quit
   Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
     Dim answer As String = ""
-    Dim corr_answer As String = ""
 
     ' The timer stops before anything else, so a tick cannot also time out this attempt and count
     ' it twice.
@@ -489,7 +488,7 @@ Public Class Form1
     ' Mod binds tighter than &, and * binds tighter than Mod, so this is (2 * Val(sn)) Mod 10. For
     ' example, 123456 gives 246912, so the code is 2. Val gives 0 for text that does not start
     ' with digits.
-    ListBox1.Items.Add(String.Format(report_format, "SECURITY CODE: ", "" & 2 * Val(sn) Mod 10 Mod 10))
+    ListBox1.Items.Add(String.Format(report_format, "SECURITY CODE: ", "" & 2 * Val(sn) Mod 10))
   End Sub
 
   'Pick a test to display
